@@ -118,4 +118,14 @@ Public Class ExportFormTests
         Assert.Equal("YOUR_DB_PASSWORD", changed("Jet OLEDB:Database Password"))
     End Sub
 
+    <Fact>
+    Public Sub CheckForUpdatesSaysSoWhenTheUpdaterIsMissing()
+        Using run As New ExportFormRun
+            ' The test host's folder has no Payroll Export Updaters\Exp_Lanravel_Updater.exe.
+            run.Start().btnUpdates.PerformClick()
+            Assert.Equal(2, run.Messages.Count)
+            Assert.StartsWith("Failed to launch Lanravel Updater.", run.Messages(1))
+        End Using
+    End Sub
+
 End Class
