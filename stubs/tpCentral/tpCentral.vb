@@ -1,6 +1,6 @@
 ' STAND-IN for tpCentral, the program that configures the data root and extracts pay periods
 ' into Access databases; it can't be had here. Given a folder, it makes that folder the data
-' root and writes a small extract there, as SQLite files under tpCentral's names:
+' root and writes a small extract there (anew each time), as SQLite files under tpCentral's names:
 '   Database\TPData.mdb           the common database, with two companies
 '   <company>\<period>\tpData.mdb one extracted pay period of the first company
 '   ExportFile.tmp                names that period, as tpCentral does after an extract
@@ -21,6 +21,7 @@ Public Module tpCentral
         Dim common As String = IO.Path.Combine(root, "Database")
         IO.Directory.CreateDirectory(common)
         common = IO.Path.Combine(common, "TPData.mdb")
+        IO.File.Delete(common)
         Execute(common, "CREATE TABLE tblCompany (idxCompany INTEGER, NameCompany TEXT)")
         Execute(common, "INSERT INTO tblCompany VALUES (?, ?)", 1, "Lanravel Foods")
         Execute(common, "INSERT INTO tblCompany VALUES (?, ?)", 2, "Lanravel Farms")
@@ -28,6 +29,7 @@ Public Module tpCentral
         Dim period As String = IO.Path.Combine(IO.Path.Combine(root, "Lanravel Foods"), "2026-11-16 to 2026-11-29")
         IO.Directory.CreateDirectory(period)
         Dim db As String = IO.Path.Combine(period, "tpData.mdb")
+        IO.File.Delete(db)
         Execute(db, "CREATE TABLE tblSystem (StartDatePeriod DATETIME, EndDatePeriod DATETIME)")
         Execute(db, "INSERT INTO tblSystem VALUES (?, ?)", #11/16/2026#, #11/29/2026#)
         Execute(db, "CREATE TABLE tblProfile (idxProfile INTEGER, ptrCompany INTEGER, NameLong TEXT, AltID TEXT, NameDepartment TEXT, Active BOOLEAN, Hourly BOOLEAN)")
