@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Runs the export form as the program does, on a data root that the tpCentral stand-in extracts
-''' into a temporary folder, and answers each message box the form shows, keeping its text.
+''' into a temporary folder. It answers each message box the form shows, keeping its text, and
+''' the folder browser, choosing the user's Personal folder.
 ''' Disposing it puts back the DataPath setting and deletes the folder.
 ''' </summary>
 Public Class ExportFormRun
@@ -31,7 +32,7 @@ Public Class ExportFormRun
                 Messages.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
                 box.Close()
             ElseIf box.GetType().Name = "DialogForm" Then
-                ' The folder browser: choose the user's Personal folder, the first under Desktop.
+                ' The folder browser: Personal is the first folder under Desktop.
                 Dim folders As TreeView = box.Controls.OfType(Of TreeView).First()
                 folders.SelectedNode = folders.Nodes(0).Nodes(0)
                 box.Controls.OfType(Of Button).First(Function(button) button.Text = "OK").PerformClick()
