@@ -90,12 +90,13 @@ Public Class Exp_Lanravel
             Me.taExtSystem.Fill(Me.DsExtractData.tblSystem)
 
             tblSystem = Me.DsExtractData.tblSystem
-            ' An empty tblSystem throws here. The empty Catch then returns False, so the export
-            ' quietly does nothing.
+            ' A missing database or an empty tblSystem throws here. The Catch says so and returns
+            ' False, so no export is written.
             TBegin = tblSystem.Rows(0).Item("StartDatePeriod")
             TEnd = tblSystem.Rows(0).Item("EndDatePeriod")
             tpGetPeriodDates = True
-        Catch
+        Catch ex As Exception
+            MsgBox("The pay period could not be read from " & PPPath & "." & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "Export Error")
         End Try
     End Function
 
@@ -147,146 +148,149 @@ Public Class Exp_Lanravel
             End If
             ' CreateText overwrites any existing file of the same name.
             CFile = IO.File.CreateText(tmpName)
-
-            ' Inactive employees are skipped entirely, even without an AltID.
-            For i = 0 To tblProfile.Rows.Count - 1
-                idxProfile = tblProfile.Rows(i).Item("idxProfile")
-                If tblProfile.Rows(i).Item("Active") Then
-                    'Active Employee
-                    total = 0
-                    If Not IsDBNull(tblProfile.Rows(i).Item("AltID")) Then
-                        rTime.Id = tblProfile.Rows(i).Item("AltID")
-                    Else
-                        rTime.Id = ""
-                    End If
-                    rTime.Det = "E"
-
-                    tmpStr = tblProfile.Rows(i).Item("NameDepartment")
-
-                    'Complete all other vairables not listed above and make sure there are no empty fields
-                    If Not rTime.Id.Trim = "" Then
-                        'every thing is okay to export now
-                        Me.taTotals.FillByPtrProfile(Me.DsExtractData.tblTotals, idxProfile)
-                        tblTotals = Me.DsExtractData.tblTotals
-                        ' Employees with no totals row get no lines. Only the first totals row is
-                        ' used.
-                        If tblTotals.Rows.Count > 0 Then
-
-                            Dim drTotals As DataRow
-                            drTotals = tblTotals.Rows(0)
-
-
-                            'first record daysTotal
-                            If tblProfile.Rows(i).Item("Hourly") Then
-
-                                ' Totals are in minutes and go out as hundredths of an hour in
-                                ' five digits with no decimal point. For example, 450 minutes is
-                                ' 7.5 hours, so 750, written as "00750". 125 minutes is 2.0833
-                                ' hours, which formats as "00208".
-                                Hours = drTotals.Item("VacTotal") / 60
-                                Hours = (Hours * 100)
-                                rTime.hours = Format(Val(Hours), "00000")
-                                rTime.detCode = TxtVac.Text
-                                ' Codes with a zero total are left out of the file.
-                                If rTime.hours > 0 Then
-                                    ' Line layout is 0, AltID, empty field, department, earning
-                                    ' code, hours, then a trailing field holding a single space.
-                                    CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
-                                End If
-
-
-                                Hours = drTotals.Item("HolTotal") / 60
-                                Hours = (Hours * 100)
-                                rTime.hours = Format(Val(Hours), "00000")
-                                rTime.detCode = TxtHoliday.Text
-                                If rTime.hours > 0 Then
-                                    CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
-                                End If
-
-                                Hours = drTotals.Item("SickTotal") / 60
-                                Hours = (Hours * 100)
-                                rTime.hours = Format(Val(Hours), "00000")
-                                rTime.detCode = TxtSick.Text
-                                If rTime.hours > 0 Then
-                                    CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
-                                End If
-
-                                Hours = drTotals.Item("OT1") / 60
-                                Hours = (Hours * 100)
-                                rTime.hours = Format(Val(Hours), "00000")
-                                rTime.detCode = TxtOT1.Text
-                                If rTime.hours > 0 Then
-                                    CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
-                                End If
-
-                                Hours = drTotals.Item("OT2") / 60
-                                Hours = (Hours * 100)
-                                rTime.hours = Format(Val(Hours), "00000")
-                                rTime.detCode = txtOT2.Text
-                                If rTime.hours > 0 Then
-                                    CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
-                                End If
-
-                                Hours = drTotals.Item("OT3") / 60
-                                Hours = (Hours * 100)
-                                rTime.hours = Format(Val(Hours), "00000")
-                                rTime.detCode = txtOT3.Text
-                                If rTime.hours > 0 Then
-                                    CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
-                                End If
-
-                                Hours = drTotals.Item("PTOTotal") / 60
-                                Hours = (Hours * 100)
-                                rTime.hours = Format(Val(Hours), "00000")
-                                rTime.detCode = txtPTO.Text
-                                If rTime.hours > 0 Then
-                                    CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
-                                End If
-
-                                Hours = drTotals.Item("JuryTotal") / 60
-                                Hours = (Hours * 100)
-                                rTime.hours = Format(Val(Hours), "00000")
-                                rTime.detCode = txtJury.Text
-                                If rTime.hours > 0 Then
-                                    CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
-                                End If
-
-                                Hours = drTotals.Item("BereavementTotal") / 60
-                                Hours = (Hours * 100)
-                                rTime.hours = Format(Val(Hours), "00000")
-                                rTime.detCode = txtBereavement.Text
-                                If rTime.hours > 0 Then
-                                    CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
-                                End If
-
-                                ' Regular hours come from ClockedTotal and are written last for
-                                ' each employee.
-                                Hours = drTotals.Item("ClockedTotal") / 60
-                                Hours = (Hours * 100)
-                                rTime.hours = Format(Val(Hours), "00000")
-                                rTime.detCode = TxtRegular.Text
-                                If rTime.hours > 0 Then
-                                    CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
-                                End If
-
-
-                            End If 'Check for Hourly Employee
-
+            Try
+                ' Inactive employees are skipped entirely, even without an AltID.
+                For i = 0 To tblProfile.Rows.Count - 1
+                    idxProfile = tblProfile.Rows(i).Item("idxProfile")
+                    If tblProfile.Rows(i).Item("Active") Then
+                        'Active Employee
+                        total = 0
+                        If Not IsDBNull(tblProfile.Rows(i).Item("AltID")) Then
+                            rTime.Id = tblProfile.Rows(i).Item("AltID")
+                        Else
+                            rTime.Id = ""
                         End If
-                    Else
-                        ' One active employee with no AltID stops the whole export. Lines already
-                        ' written for earlier employees stay in the closed file.
-                        Dim tmpName2 As Object = tblProfile.Rows(i).Item("NameLong")
-                        Dim Msg As Object = "Employee '" & tmpName2 & "' does not have a valid Alternative ID number" & vbLf & vbTab & "check the employee profile in ZalvaRex Central"
-                        MsgBox(Msg, MsgBoxStyle.OkOnly, "Lanravel Export")
-                        MsgBox("Export was not successful!", MsgBoxStyle.Critical)
-                        CFile.Close()
-                        Exit Sub
-                    End If 'if the id field is empty
-                End If 'Active Employee Only
-            Next i
+                        rTime.Det = "E"
 
-            CFile.Close()
+                        tmpStr = tblProfile.Rows(i).Item("NameDepartment")
+                        If tmpStr.Contains(cb) OrElse tmpStr.Contains(qt) Then tmpStr = qt & tmpStr.Replace(qt, qt & qt) & qt
+
+                        'Complete all other vairables not listed above and make sure there are no empty fields
+                        If Not rTime.Id.Trim = "" Then
+                            'every thing is okay to export now
+                            Me.taTotals.FillByPtrProfile(Me.DsExtractData.tblTotals, idxProfile)
+                            tblTotals = Me.DsExtractData.tblTotals
+                            ' Employees with no totals row get no lines. Only the first totals row is
+                            ' used.
+                            If tblTotals.Rows.Count > 0 Then
+
+                                Dim drTotals As DataRow
+                                drTotals = tblTotals.Rows(0)
+
+
+                                'first record daysTotal
+                                If tblProfile.Rows(i).Item("Hourly") Then
+
+                                    ' Totals are in minutes and go out as hundredths of an hour in
+                                    ' five digits with no decimal point. For example, 450 minutes is
+                                    ' 7.5 hours, so 750, written as "00750". 125 minutes is 2.0833
+                                    ' hours, which formats as "00208".
+                                    Hours = drTotals.Item("VacTotal") / 60
+                                    Hours = (Hours * 100)
+                                    rTime.hours = Format(Val(Hours), "00000")
+                                    rTime.detCode = TxtVac.Text
+                                    ' Codes with a zero total are left out of the file.
+                                    If rTime.hours > 0 Then
+                                        ' Line layout is 0, AltID, empty field, department (quoted
+                                        ' when it holds a comma or a quote), earning code, hours, then
+                                        ' a trailing field holding a single space.
+                                        CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
+                                    End If
+
+
+                                    Hours = drTotals.Item("HolTotal") / 60
+                                    Hours = (Hours * 100)
+                                    rTime.hours = Format(Val(Hours), "00000")
+                                    rTime.detCode = TxtHoliday.Text
+                                    If rTime.hours > 0 Then
+                                        CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
+                                    End If
+
+                                    Hours = drTotals.Item("SickTotal") / 60
+                                    Hours = (Hours * 100)
+                                    rTime.hours = Format(Val(Hours), "00000")
+                                    rTime.detCode = TxtSick.Text
+                                    If rTime.hours > 0 Then
+                                        CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
+                                    End If
+
+                                    Hours = drTotals.Item("OT1") / 60
+                                    Hours = (Hours * 100)
+                                    rTime.hours = Format(Val(Hours), "00000")
+                                    rTime.detCode = TxtOT1.Text
+                                    If rTime.hours > 0 Then
+                                        CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
+                                    End If
+
+                                    Hours = drTotals.Item("OT2") / 60
+                                    Hours = (Hours * 100)
+                                    rTime.hours = Format(Val(Hours), "00000")
+                                    rTime.detCode = txtOT2.Text
+                                    If rTime.hours > 0 Then
+                                        CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
+                                    End If
+
+                                    Hours = drTotals.Item("OT3") / 60
+                                    Hours = (Hours * 100)
+                                    rTime.hours = Format(Val(Hours), "00000")
+                                    rTime.detCode = txtOT3.Text
+                                    If rTime.hours > 0 Then
+                                        CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
+                                    End If
+
+                                    Hours = drTotals.Item("PTOTotal") / 60
+                                    Hours = (Hours * 100)
+                                    rTime.hours = Format(Val(Hours), "00000")
+                                    rTime.detCode = txtPTO.Text
+                                    If rTime.hours > 0 Then
+                                        CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
+                                    End If
+
+                                    Hours = drTotals.Item("JuryTotal") / 60
+                                    Hours = (Hours * 100)
+                                    rTime.hours = Format(Val(Hours), "00000")
+                                    rTime.detCode = txtJury.Text
+                                    If rTime.hours > 0 Then
+                                        CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
+                                    End If
+
+                                    Hours = drTotals.Item("BereavementTotal") / 60
+                                    Hours = (Hours * 100)
+                                    rTime.hours = Format(Val(Hours), "00000")
+                                    rTime.detCode = txtBereavement.Text
+                                    If rTime.hours > 0 Then
+                                        CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
+                                    End If
+
+                                    ' Regular hours come from ClockedTotal and are written last for
+                                    ' each employee.
+                                    Hours = drTotals.Item("ClockedTotal") / 60
+                                    Hours = (Hours * 100)
+                                    rTime.hours = Format(Val(Hours), "00000")
+                                    rTime.detCode = TxtRegular.Text
+                                    If rTime.hours > 0 Then
+                                        CFile.WriteLine("0," & rTime.Id & ",," & tmpStr & "," & rTime.detCode & "," & rTime.hours & ", ")
+                                    End If
+
+
+                                End If 'Check for Hourly Employee
+
+                            End If
+                        Else
+                            ' One active employee with no AltID stops the whole export. Lines already
+                            ' written for earlier employees stay in the closed file.
+                            Dim tmpName2 As Object = tblProfile.Rows(i).Item("NameLong")
+                            Dim Msg As Object = "Employee '" & tmpName2 & "' does not have a valid Alternative ID number" & vbLf & vbTab & "check the employee profile in ZalvaRex Central"
+                            MsgBox(Msg, MsgBoxStyle.OkOnly, "Lanravel Export")
+                            MsgBox("Export was not successful!", MsgBoxStyle.Critical)
+                            CFile.Close()
+                            Exit Sub
+                        End If 'if the id field is empty
+                    End If 'Active Employee Only
+                Next i
+            Finally
+                CFile.Close()
+            End Try
             MsgBox("The export was created successfully!", MsgBoxStyle.Information, "Successful Export")
         Else
             'no file name has been entered
