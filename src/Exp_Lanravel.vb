@@ -279,8 +279,7 @@ Public Class Exp_Lanravel
                         Else
                             ' One active employee with no AltID stops the whole export. Lines already
                             ' written for earlier employees stay in the closed file.
-                            Dim tmpName2 As Object = tblProfile.Rows(i).Item("NameLong")
-                            Dim Msg As Object = "Employee '" & tmpName2 & "' does not have a valid Alternative ID number" & vbLf & vbTab & "check the employee profile in ZalvaRex Central"
+                            Dim Msg As String = "Employee '" & tblProfile.Rows(i).Item("NameLong") & "' does not have a valid Alternative ID number" & vbLf & vbTab & "check the employee profile in ZalvaRex Central"
                             MsgBox(Msg, MsgBoxStyle.OkOnly, "Lanravel Export")
                             MsgBox("Export was not successful!", MsgBoxStyle.Critical)
                             CFile.Close()
